@@ -133,7 +133,7 @@ Partial Class HistoryChart
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(484, 462)
+        Me.ClientSize = New System.Drawing.Size(484, 485)
         Me.ControlBox = False
         Me.Controls.Add(Me.lblChartTime)
         Me.Controls.Add(Me.cobChartTime)
