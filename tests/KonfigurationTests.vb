@@ -2,6 +2,7 @@ Public Class KonfigurationTests
 
     <Fact>
     Public Sub KButtonAndDoubleClickOpenIt_AusblendenSavesAndHides()
+        Dim port As String = "/tmp/port-" & Environment.TickCount
         App.Start()
         App.Run(Sub()
                     App.Forms.Form1.Button1.PerformClick()
@@ -11,12 +12,12 @@ Public Class KonfigurationTests
                     GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
                         Invoke(App.Forms.Form1.AquaGauge1, {EventArgs.Empty})
                     Assert.True(App.Forms.Konfiguration.Visible)
-                    Strom.My.MySettings.Default.cobRS232Port = Device.Port
+                    Strom.My.MySettings.Default.cobRS232Port = port
                     App.Forms.Konfiguration.btnHide.PerformClick()
                     Assert.False(App.Forms.Konfiguration.Visible)
                 End Sub)
         Strom.My.MySettings.Default.Reload()
-        Assert.Equal(Device.Port, Strom.My.MySettings.Default.cobRS232Port)
+        Assert.Equal(port, Strom.My.MySettings.Default.cobRS232Port)
     End Sub
 
     <Theory>
