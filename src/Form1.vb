@@ -260,9 +260,10 @@ err1:
             AsciiNr = SerialPort1.ReadByte
             Zeichen = ChrW(AsciiNr)
             If AsciiNr = 13 Then
-                ' The measured value is the fifth ";"-separated field, index 4.
+                ' The measured value is the fifth ";"-separated field, index 4. A record with fewer
+                ' fields, such as the rest of one whose start was not read, is passed over.
                 ArrayDaten = Split(Datensatz, ";")
-                If DataFormatOK = 1 Then
+                If DataFormatOK = 1 AndAlso UBound(ArrayDaten) >= 4 Then
                     ' Val reads only "." as the decimal point and stops at the first character it
                     ' cannot parse, so a non-numeric field gives 0. Negative readings are shown as
                     ' 0.

@@ -22,6 +22,9 @@ Public Class DeviceTests
             Assert.True(App.WaitFor(Function() App.Forms.Form1.AquaGauge1.Value = 7))
             Device.Send(String.Concat(Enumerable.Repeat("xyz;1;;;4" & vbCr, 6)))
             Assert.True(App.WaitFor(Function() App.Forms.Form1.txtStatus.Text.Contains("Falsches Datenformat") AndAlso App.Forms.Form1.AquaGauge1.Value = 7))
+            ' A record with fewer than five fields, such as the rest of one whose start was not read, is passed over.
+            Device.Send("value;1" & vbCr & "value;2;;;9" & vbCr)
+            Assert.True(App.WaitFor(Function() App.Forms.Form1.txtDialValueMaxD.Text = "9.0"))
         End Using
     End Sub
 
