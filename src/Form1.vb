@@ -134,26 +134,25 @@ Public Class Form1
         ' -----------------------------------
         ' Name of COM Port
         ' ----------------
-        Dim txtStartBits As Integer = 0
+        Dim intParity As Integer = 0
         Dim txtSerialPort As String = ""
         If My.Settings.cobRS232Port Is Nothing Or My.Settings.cobRS232Port Is "" Then
             txtSerialPort = "COM1"
         Else
             txtSerialPort = My.Settings.cobRS232Port
         End If
-        ' txtStartBits holds the parity value. An unmatched setting leaves it at 0, which is
-        ' Parity.None.
+        ' An unmatched parity setting leaves intParity at 0, which is Parity.None.
         Select Case My.Settings.cobParity
             Case "None"
-                txtStartBits = System.IO.Ports.Parity.None
+                intParity = System.IO.Ports.Parity.None
             Case "Odd"
-                txtStartBits = System.IO.Ports.Parity.Odd
+                intParity = System.IO.Ports.Parity.Odd
             Case "Even"
-                txtStartBits = System.IO.Ports.Parity.Even
+                intParity = System.IO.Ports.Parity.Even
             Case "Mark"
-                txtStartBits = System.IO.Ports.Parity.Mark
+                intParity = System.IO.Ports.Parity.Mark
             Case "Space"
-                txtStartBits = System.IO.Ports.Parity.Space
+                intParity = System.IO.Ports.Parity.Space
         End Select
         SerialPort1.BaudRate = CInt(My.Settings.cobBaudrate)
         ' 
@@ -164,7 +163,7 @@ Public Class Form1
         SerialPort1.PortName = txtSerialPort
         SerialPort1.ReadTimeout = 3000
         SerialPort1.WriteTimeout = 1000
-        SerialPort1.Parity = txtStartBits
+        SerialPort1.Parity = intParity
         ' port open
         ' ---------
         On Error GoTo err1
