@@ -27,7 +27,6 @@ Public Class Form1
         ' Check for Seriel ports in system
         ' -------------------------------
         Dim CountComPorts As Integer = 0
-        CountComPorts = 0
         ' Val stops at the second ".", so a version string such as "4.0.30319.42000" yields 4.
         If Val(Environment.Version.ToString) < 4 Then
             MsgBox("Dieses Programm benötigt mindestens die Microsoft .NET Version 4.0. Bitte installieren Sie die .NET Version 4.0 oder höher von Microsoft", MsgBoxStyle.Critical, "Digalox  V 1.0 Basic   © by Max Muster")
@@ -63,7 +62,7 @@ Public Class Form1
         AquaGauge1.PointerColor = My.Settings.txtPointerColor
         AquaGauge1.DigitalValueColor = My.Settings.txtDigitalValueColor
         AquaGauge1.DigitalValueBackColor = My.Settings.txtDigitalValueBackColor
-        AquaGauge1.DigitalValueBackAlpha = CInt(My.Settings.txtSaveTxtDigitalValueBackAlpha)
+        AquaGauge1.DigitalValueBackAlpha = My.Settings.txtSaveTxtDigitalValueBackAlpha
         AquaGauge1.DialColor = My.Settings.txtDialColor
         If My.Settings.txtFormText = "" Then
             Me.Text = Programmversion & txtLizenzBox
@@ -75,12 +74,12 @@ Public Class Form1
         Me.Text = My.Settings.txtFormText & Programmversion & txtLizenzBox
         AquaGauge1.MinValue = My.Settings.txtMinValue
         AquaGauge1.MaxValue = My.Settings.txtMaxValue
-        AquaGauge1.ScaleFontSizeDivider = CInt(My.Settings.txtScaleFontSizeDivider)
-        AquaGauge1.NoOfDivisions = CInt(My.Settings.txtNoOfDivisions)
-        AquaGauge1.NoOfSubDivisions = CInt(My.Settings.txtNoOfSubDivisions)
+        AquaGauge1.ScaleFontSizeDivider = My.Settings.txtScaleFontSizeDivider
+        AquaGauge1.NoOfDivisions = My.Settings.txtNoOfDivisions
+        AquaGauge1.NoOfSubDivisions = My.Settings.txtNoOfSubDivisions
         AquaGauge1.ScaleColor = My.Settings.txtScaleColor
         AquaGauge1.RimColor = My.Settings.txtRimColor
-        AquaGauge1.DialTextVOffset = CInt(My.Settings.txtDialTextVOffset)
+        AquaGauge1.DialTextVOffset = My.Settings.txtDialTextVOffset
         AquaGauge1.DialTextFont = My.Settings.txtDialTextFont
         AquaGauge1.DialTextColor = My.Settings.txtDialTextColor
         AquaGauge1.Threshold1Start = My.Settings.txtThreshold1Start
@@ -89,7 +88,7 @@ Public Class Form1
         AquaGauge1.Threshold2Start = My.Settings.txtThreshold2Start
         AquaGauge1.Threshold2Stop = My.Settings.txtThreshold2Stop
         AquaGauge1.Threshold2Color = My.Settings.txtThreshold2Color
-        AquaGauge1.Glossiness = CSng(My.Settings.txtGlossiness)
+        AquaGauge1.Glossiness = My.Settings.txtGlossiness
         AquaGauge1.DialText = My.Settings.txtDialText
         ' set Window position
         Dim intBildschirmX, intBildschirmY As Integer
@@ -428,7 +427,7 @@ err1:
         ' from the stored values.
         If My.Settings.mtbWindowStartPosX <> Me.Location.X Or My.Settings.mtbWindowStartPosY <> Me.Location.Y Or My.Settings.intWidth <> Me.Width Or My.Settings.intHeight <> Me.Height Then
             If MsgBox("Das Fenster wurde verschoben. Soll die neue Position und Grösse gespeichert werden?", MsgBoxStyle.YesNo Or MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Question, "Digalox  V 1.0 Basic   © by Max Muster") = MsgBoxResult.Yes Then
-                My.Settings.intWidth = CInt(Me.Width)
+                My.Settings.intWidth = Me.Width
                 My.Settings.intHeight = Me.Height
                 My.Settings.mtbWindowStartPosX = CStr(Me.Location.X)     ' startpostion nach links
                 My.Settings.mtbWindowStartPosY = CStr(Me.Location.Y)     ' startposition nach oben
@@ -462,7 +461,7 @@ err1:
         HistoryChart.Visible = True
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs)
-        My.Settings.cobRS232Port = CStr(5)
+        My.Settings.cobRS232Port = "5"
         My.Settings.Save()
         My.Settings.Reload()
     End Sub
